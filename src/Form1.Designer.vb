@@ -558,7 +558,7 @@ Partial Public Class Form1
         'ToolTip
         '
         Me.ToolTip.AutomaticDelay = 0
-        Me.ToolTip.AutoPopDelay = 0
+        Me.ToolTip.AutoPopDelay = 5000
         Me.ToolTip.InitialDelay = 1
         Me.ToolTip.ReshowDelay = 1
         Me.ToolTip.ShowAlways = True
