@@ -15,7 +15,7 @@ Public Class Form1Tests
         Dim b As New Bitmap(20, 10)
         b.Save(png, Imaging.ImageFormat.Png)
         f.Show()
-        Xdo("windowfocus --sync " & f.Handle.ToString())
+        Focus(f)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -35,6 +35,10 @@ Public Class Form1Tests
         Pump()
     End Sub
 
+    Private Shared Sub Focus(w As Form)
+        Xdo("windowfocus --sync " & w.Handle.ToString())
+    End Sub
+
     ' Runs act and answers the dialogs that it opens, one answer a dialog, in order; then gives the form
     ' its focus back, as a window manager does.
     Private Sub Answer(act As Action, answers As Action(Of Form)())
@@ -44,7 +48,7 @@ Public Class Form1Tests
                                For Each d As Form In Application.OpenForms
                                    If d IsNot f AndAlso d.Visible AndAlso Not seen.Contains(d) AndAlso seen.Count < answers.Length Then
                                        seen.Add(d)
-                                       Xdo("windowfocus --sync " & d.Handle.ToString())
+                                       Focus(d)
                                        answers(seen.Count - 1)(d)
                                        Exit For
                                    End If
@@ -53,7 +57,7 @@ Public Class Form1Tests
         t.Start()
         act()
         t.Dispose()
-        If answers.Length > 0 Then Xdo("windowfocus --sync " & f.Handle.ToString())
+        If answers.Length > 0 Then Focus(f)
         Assert.Equal(answers.Length, seen.Count)
     End Sub
 
@@ -126,6 +130,7 @@ Public Class Form1Tests
         Assert.Equal({"185", "92", "185", "185"}, {f.TxtX.Text, f.TxtY.Text, f.TxtH.Text, f.TxtW.Text})
         Assert.Equal({"X: 185  Y: 92", "X: 185  Y: 92", "X: 185  Y: 92"}, {f.LblcurPos1.Text, f.LblCurPos2.Text, f.lblcurpos3.Text})
     End Sub
+
     ' The selection, as the picture's mouse handlers leave it.
     Private Sub Area(x As Integer, y As Integer, h As Integer, w As Integer)
         f.TxtX.Text = x
