@@ -14,6 +14,9 @@ Public Class Form1Tests
     Public Sub New()
         Dim b As New Bitmap(20, 10)
         b.Save(png, Imaging.ImageFormat.Png)
+        ' Mono's file dialog reopens in the folder last used (~/.mono/mwf_config), and where that folder is
+        ' gone it shows an error box that no test answers; so it starts in the tests' own folder.
+        f.OpenFileDialog1.InitialDirectory = Path.GetDirectoryName(png)
         f.Show()
         Focus(f)
     End Sub
