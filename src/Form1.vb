@@ -82,7 +82,7 @@ Partial Public Class Form1
     End Function
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        ColorDialog1.ShowDialog()
+        If ColorDialog1.ShowDialog() <> DialogResult.OK Then Return
 
         TxtColor.BackColor = ColorDialog1.Color
 
@@ -99,7 +99,7 @@ Partial Public Class Form1
         ' Every picker shares OpenFileDialog1, so the filter is set again each time.
         fd = OpenFileDialog1
         fd.Filter = "Png files|*.png"
-        fd.ShowDialog()
+        If fd.ShowDialog() <> DialogResult.OK Then fd.FileName = ""
 
         strFileName = fd.FileName
         BGimage = strFileName
@@ -111,7 +111,9 @@ Partial Public Class Form1
         End If
 
 
+        Dim old As Image = PictureBox1.Image
         PictureBox1.Image = Image.FromFile(strFileName)
+        old.Dispose()
 
     End Sub
 
@@ -120,7 +122,7 @@ Partial Public Class Form1
         ' Each entry is a finished XML line, and btnMake writes it out unchanged. Removing it from
         ' the list removes it from the skin.
         If TxtX.Text <> "" And TxtY.Text <> "" And TxtHex.Text <> "" And TxtText.Text <> "" And ComboBox1.Text <> "" Then
-            Me.LstItems.Items.Add("<Text Left=""" & TxtX.Text & """ Top=""" & TxtY.Text & """ Align=""" & ComboBox1.Text & """ Color=""" & TxtHex.Text & """ Source=""" & TxtText.Text & """></Text>")
+            Me.LstItems.Items.Add("<Text Left=""" & TxtX.Text & """ Top=""" & TxtY.Text & """ Align=""" & ComboBox1.Text & """ Color=""" & TxtHex.Text & """ Source=""" & System.Security.SecurityElement.Escape(TxtText.Text) & """></Text>")
         Else
             MsgBox("You must give the position, color, and string", , "Missing Information")
 
@@ -175,7 +177,7 @@ Partial Public Class Form1
 
         fd = OpenFileDialog1
         fd.Filter = "Png files|*.png"
-        fd.ShowDialog()
+        If fd.ShowDialog() <> DialogResult.OK Then fd.FileName = ""
 
         strFileName = fd.FileName
         Loadimage = strFileName
@@ -190,7 +192,7 @@ Partial Public Class Form1
 
         fd = OpenFileDialog1
         fd.Filter = "Png files|*.png"
-        fd.ShowDialog()
+        If fd.ShowDialog() <> DialogResult.OK Then fd.FileName = ""
 
         strFileName = fd.FileName
         FMimage = strFileName
@@ -237,7 +239,7 @@ Partial Public Class Form1
 
 
     Private Sub Btntextcolor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btntextcolor.Click
-        ColorDialog1.ShowDialog()
+        If ColorDialog1.ShowDialog() <> DialogResult.OK Then Return
 
         MenTxtColor = "0xFF" & VBHexColor(ColorDialog1.Color.R, ColorDialog1.Color.G, ColorDialog1.Color.B)
 
@@ -245,7 +247,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub btnAtextcolor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAtextcolor.Click
-        ColorDialog1.ShowDialog()
+        If ColorDialog1.ShowDialog() <> DialogResult.OK Then Return
 
         MenATxtColor = "0xFF" & VBHexColor(ColorDialog1.Color.R, ColorDialog1.Color.G, ColorDialog1.Color.B)
 
@@ -383,10 +385,10 @@ Partial Public Class Form1
         ' File.CreateText replaces any existing Skin.xml. Elements appear in the order of the
         ' WriteLine calls below, so moving a call changes the layout of the file.
         Dim twfw As TextWriter = File.CreateText("C:\UnleashXSkins\" & SkinName & "\Skin.xml")
-        twfw.WriteLine("<Skin Name=""" & SkinName & """>")
+        twfw.WriteLine("<Skin Name=""" & System.Security.SecurityElement.Escape(SkinName) & """>")
         twfw.WriteLine("<Information>")
 
-        twfw.WriteLine("<Author>" & Author & "</Author>")
+        twfw.WriteLine("<Author>" & System.Security.SecurityElement.Escape(Author) & "</Author>")
         twfw.WriteLine("<Copyright>" & Year(Today) & " Skinned by Sketchy Skinner</Copyright>")
         twfw.WriteLine("<Version>" & Version & "</Version>")
         twfw.WriteLine("</Information>")
@@ -569,18 +571,16 @@ Partial Public Class Form1
         Dim pointx As Integer
         Dim pointy As Integer
 
-        ' MousePosition is in screen coordinates, so the origin is found from the active form's
+        ' MousePosition is in screen coordinates, so the origin is found from this form's
         ' outer position plus fixed offsets. Moving PictureBox1 or changing the window frame needs
         ' these offsets changed too.
-        pointx = ratiox * (MousePosition.X - (Form.ActiveForm.Left + 12))
-        pointy = ratioy * (MousePosition.Y - (Form.ActiveForm.Top + 58))
+        pointx = ratiox * (MousePosition.X - (Me.Left + 12))
+        pointy = ratioy * (MousePosition.Y - (Me.Top + 58))
         ToolTip.SetToolTip(PictureBox1, pointx & " X " & pointy)
 
 
         selector.Location = New Point(PtX, PtY)
         selector.Size = New Size(MousePosition.X - PtX, MousePosition.Y - PtY)
-
-        selectorold = selector
 
         If havemouse = True Then
             selector.Location = New Point(PtX, PtY)
@@ -627,8 +627,8 @@ Partial Public Class Form1
         Dim pointx As Integer
         Dim pointy As Integer
 
-        pointx = ratiox * (MousePosition.X - (Form.ActiveForm.Left + 12))
-        pointy = ratioy * (MousePosition.Y - (Form.ActiveForm.Top + 58))
+        pointx = ratiox * (MousePosition.X - (Me.Left + 12))
+        pointy = ratioy * (MousePosition.Y - (Me.Top + 58))
         ' TxtX is set before TxtY because the position labels refresh only on TxtY's TextChanged,
         ' and they read both boxes.
         TxtX.Text = pointx
@@ -645,8 +645,8 @@ Partial Public Class Form1
         Dim pointx As Integer
         Dim pointy As Integer
 
-        pointx = ratiox * (MousePosition.X - (Form.ActiveForm.Left + 12))
-        pointy = ratioy * (MousePosition.Y - (Form.ActiveForm.Top + 58))
+        pointx = ratiox * (MousePosition.X - (Me.Left + 12))
+        pointy = ratioy * (MousePosition.Y - (Me.Top + 58))
         ' Width and height are the release point minus the press point, in image pixels. Pressing
         ' at 40,30 and releasing at 140,90 gives W 100 and H 60. Dragging up or left gives zero or
         ' negative values, which the position handlers refuse.
@@ -670,7 +670,7 @@ Partial Public Class Form1
 
         fd = OpenFileDialog1
         fd.Filter = "xpr files|*.xpr"
-        fd.ShowDialog()
+        If fd.ShowDialog() <> DialogResult.OK Then fd.FileName = ""
 
         strFileName = fd.FileName
         NfoFont = strFileName
@@ -688,7 +688,7 @@ Partial Public Class Form1
 
         fd = OpenFileDialog1
         fd.Filter = "xpr files|*.xpr"
-        fd.ShowDialog()
+        If fd.ShowDialog() <> DialogResult.OK Then fd.FileName = ""
 
         strFileName = fd.FileName
         menfont = strFileName
@@ -706,7 +706,7 @@ Partial Public Class Form1
 
         fd = OpenFileDialog1
         fd.Filter = "Png files|*.png"
-        fd.ShowDialog()
+        If fd.ShowDialog() <> DialogResult.OK Then fd.FileName = ""
 
         strFileName = fd.FileName
 
@@ -720,6 +720,7 @@ Partial Public Class Form1
         ' then locked so btnMake writes to the same folder.
         If SkinName = "" Then
             SkinName = InputBox("Please enter a name for your skin.", "Name")
+            If SkinName = "" Then Return
             TxtSName.Text = SkinName
             TxtSName.ReadOnly = True
         End If

@@ -10,10 +10,12 @@ Public Class Form1Tests
 
     Private ReadOnly f As New Form1
     Private ReadOnly png As String = Path.GetFullPath("pick.png")
+    Private ReadOnly font As String = Path.GetFullPath("font.xpr")
 
     Public Sub New()
         Dim b As New Bitmap(20, 10)
         b.Save(png, Imaging.ImageFormat.Png)
+        File.WriteAllText(font, "font")
         ' Mono's file dialog reopens in the folder last used (~/.mono/mwf_config), and where that folder is
         ' gone it shows an error box that no test answers; so it starts in the tests' own folder.
         f.OpenFileDialog1.InitialDirectory = Path.GetDirectoryName(png)
@@ -122,6 +124,13 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub Dragging_on_the_picture_selects_an_area_in_image_pixels()
+        ' Another window has had the focus last, so none of this program's windows is active.
+        Using other As New Form
+            other.Show()
+            Focus(other)
+        End Using
+        Pump()
+        Assert.Null(Form.ActiveForm)
         ' The handlers place the picture at 12, 58 from the window's corner; 640 x 480 shown in 346 x 260.
         Dim x = f.Left + 12, y = f.Top + 58
         Xdo($"mousemove {x + 150} {y + 150}")
@@ -170,6 +179,10 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub Background_loading_and_file_manager_images_are_shown_and_copied()
+        ' The pickers share one file dialog: a cancelled one must not take the file that another picked.
+        Press(f.btnnfofont, Pick(font))
+        Press(f.BtnImage, Click("Cancel"))
+        Assert.Equal(New Size(640, 480), f.PictureBox1.Image.Size)
         Press(f.BtnImage, Pick(png))
         Assert.Equal(New Size(20, 10), f.PictureBox1.Image.Size)
         Press(f.BtnLoading, Pick(png))
@@ -184,12 +197,10 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub Picked_fonts_are_copied_and_named_and_a_cancelled_one_is_left_out()
-        Dim font = Path.GetFullPath("font.xpr")
-        File.WriteAllText(font, "font")
-        Press(f.btnmenfont, Click("Cancel"))
-        Assert.Equal("", f.TxtMenFont.Text)
         Press(f.btnnfofont, Pick(font))
         Assert.Equal(font, f.TxtNfoFont.Text)
+        Press(f.btnmenfont, Click("Cancel"))
+        Assert.Equal("", f.TxtMenFont.Text)
         Ready("Fonts")
         Dim xml = Made("Fonts")
         Assert.Contains("<InfoFont>info.xpr</InfoFont>", xml)
