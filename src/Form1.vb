@@ -23,19 +23,19 @@ Partial Public Class Form1
     Dim selectorold As Rectangle
     Dim PtX As Integer
     Dim PtY As Integer
-    Dim havemouse As New Boolean
+    Dim havemouse As Boolean
     Dim colorText As String
     Dim BGimage As String
     Dim Loadimage As String
     Dim FMimage As String
     Dim Globe As Boolean
     Dim Orb As Boolean
-    Dim BGaudio As Boolean = CType("False", Boolean)
-    Dim LSinfo As Boolean = CType("False", Boolean)
-    Dim smooth As Boolean = CType("False", Boolean)
-    Dim Rotate As Boolean = CType("False", Boolean)
-    Dim MenIcon As Boolean = CType("False", Boolean)
-    Dim Arrows As Boolean = CType("False", Boolean)
+    Dim BGaudio As Boolean = False
+    Dim LSinfo As Boolean = False
+    Dim smooth As Boolean = False
+    Dim Rotate As Boolean = False
+    Dim MenIcon As Boolean = False
+    Dim Arrows As Boolean = False
     ''' <summary>
     ''' -1 marks a position or size that hasn't been set yet. btnMake refuses to build while any
     ''' checked field is still -1.
@@ -50,7 +50,7 @@ Partial Public Class Form1
     Dim VidPosY As Integer = -1
     Dim VidWidth As Integer = -1
     Dim VidHeight As Integer = -1
-    Dim VidAudio As Boolean = CType("False", Boolean)
+    Dim VidAudio As Boolean = False
     Dim SkinName As String = ""
     Dim Author As String
     Dim Version As Double
@@ -287,58 +287,58 @@ Partial Public Class Form1
 
 
         If RBGlobe.Checked = True Then
-            Globe = CType("True", Boolean)
+            Globe = True
         Else
-            Globe = CType("False", Boolean)
+            Globe = False
         End If
 
 
         If RBorb.Checked = True Then
-            Orb = CType("True", Boolean)
+            Orb = True
         Else
-            Orb = CType("False", Boolean)
+            Orb = False
         End If
 
         If RBbgaudio.Checked = True Then
-            BGaudio = CType("True", Boolean)
+            BGaudio = True
         Else
-            BGaudio = CType("False", Boolean)
+            BGaudio = False
         End If
 
 
         If RBLS.Checked = True Then
-            LSinfo = CType("True", Boolean)
+            LSinfo = True
         Else
-            LSinfo = CType("False", Boolean)
+            LSinfo = False
         End If
         If RBSmooth.Checked = True Then
-            smooth = CType("True", Boolean)
+            smooth = True
         Else
-            smooth = CType("False", Boolean)
+            smooth = False
         End If
 
         If RBVidAudio.Checked = True Then
-            VidAudio = CType("True", Boolean)
+            VidAudio = True
         Else
-            VidAudio = CType("False", Boolean)
+            VidAudio = False
         End If
 
         If RBrotate.Checked = True Then
-            Rotate = CType("True", Boolean)
+            Rotate = True
         Else
-            Rotate = CType("False", Boolean)
+            Rotate = False
         End If
 
         If RBIcon.Checked = True Then
-            MenIcon = CType("True", Boolean)
+            MenIcon = True
         Else
-            MenIcon = CType("False", Boolean)
+            MenIcon = False
         End If
         ' The checkbox reads "Hide Arrows", so checked writes ShowArrows False.
         If RBArrows.Checked = True Then
-            Arrows = CType("False", Boolean)
+            Arrows = False
         Else
-            Arrows = CType("True", Boolean)
+            Arrows = True
         End If
 
         SkinName = TxtSName.Text
