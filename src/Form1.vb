@@ -725,7 +725,7 @@ Partial Public Class Form1
             TxtSName.ReadOnly = True
         End If
 
-        If Not Directory.Exists(("C:\UnleashXSkins\")) Then
+        If Not Directory.Exists("C:\UnleashXSkins\") Then
             Directory.CreateDirectory("C:\UnleashXSkins\")
         End If
 
@@ -736,15 +736,15 @@ Partial Public Class Form1
         If File.Exists(Txtimg.Text) Then
             ' Files are numbered img0.png, img1.png and so on from pix. pix starts at 0 when the
             ' program starts, so a file with the same number from an earlier run is replaced.
-            If File.Exists("C:\UnleashXSkins\" & SkinName & "\img" & CType(pix, String) & ".png") Then
-                File.Delete("C:\UnleashXSkins\" & SkinName & "\img" & CType(pix, String) & ".png")
+            If File.Exists("C:\UnleashXSkins\" & SkinName & "\img" & pix & ".png") Then
+                File.Delete("C:\UnleashXSkins\" & SkinName & "\img" & pix & ".png")
             End If
-            File.Copy(Txtimg.Text, "C:\UnleashXSkins\" & SkinName & "\img" & CType(pix, String) & ".png")
+            File.Copy(Txtimg.Text, "C:\UnleashXSkins\" & SkinName & "\img" & pix & ".png")
 
 
             ' Uses the last area set with Btnimgpos. If that was never pressed, all four values
             ' are 0.
-            LstIMG.Items.Add("<Image Opacity=""" & TxtIMGO.Text & """ Top=""" & CType(imgy, String) & """ Left=""" & CType(imgx, String) & """ Width=""" & CType(imgw, String) & """ Height=""" & CType(imgh, String) & """>" & "img" & CType(pix, String) & ".png</Image>")
+            LstIMG.Items.Add("<Image Opacity=""" & TxtIMGO.Text & """ Top=""" & imgy & """ Left=""" & imgx & """ Width=""" & imgw & """ Height=""" & imgh & """>img" & pix & ".png</Image>")
 
         End If
 
@@ -760,7 +760,7 @@ Partial Public Class Form1
             imgx = CType(TxtX.Text, Integer)
             imgh = CType(TxtH.Text, Integer)
             imgw = CType(TxtW.Text, Integer)
-            LblIMGpos.Text = "Pos: " & CType(imgx, String) & ", " & CType(imgy, String) & " Size: " & CType(imgw, String) & " X " & CType(imgh, String)
+            LblIMGpos.Text = "Pos: " & imgx & ", " & imgy & " Size: " & imgw & " X " & imgh
         End If
 
     End Sub
