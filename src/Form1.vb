@@ -70,15 +70,9 @@ Partial Public Class Form1
     ''' </summary>
     Private Function VBHexColor(ByVal r As Long, ByVal g As Long, ByVal b As Long) As String
         ' Colors are written as 6 digit hex coded colour numbers (eg. 00A812)
-        Dim strTemp As String
-        Dim strHex As String
 
-
-        ' Now get the color code in hex format (OO=color not present, FF=full)
-        strTemp = CStr(b + 256 * (g + 256 * r))
-        strHex = Hex(strTemp).PadLeft(6, "0"c)
-
-        Return strHex
+        ' Now get the color code in hex format (00=color not present, FF=full)
+        Return Hex(b + 256 * (g + 256 * r)).PadLeft(6, "0"c)
     End Function
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
