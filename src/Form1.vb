@@ -590,16 +590,15 @@ Partial Public Class Form1
     End Sub
 
     Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
-        MsgBox("UnleashX Sketchy Skinner" & Chr(13) & "By Sam Porter, report bugs to sam.porter@mail.example" & Chr(13) & "Version Beta 1.1 2004", , "About Sketchy Skinner")
+        MsgBox("UnleashX Sketchy Skinner" & vbCr & "By Sam Porter, report bugs to sam.porter@mail.example" & vbCr & "Version Beta 1.1 2004", , "About Sketchy Skinner")
 
     End Sub
     Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
     End Sub
     Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
-        ' Style 1 shows OK and Cancel. End stops the program immediately, without the form's
-        ' closing events.
-        If MsgBox("Are you sure you want to quit?" & Chr(13) & "you will lose all work since your last build!", 1, "Quit?") = MsgBoxResult.Ok Then
+        ' End stops the program immediately, without the form's closing events.
+        If MsgBox("Are you sure you want to quit?" & vbCr & "you will lose all work since your last build!", MsgBoxStyle.OkCancel, "Quit?") = MsgBoxResult.Ok Then
             End
 
 
