@@ -86,7 +86,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnImage.Click
+    Private Sub BtnImage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnImage.Click
         Dim fd As OpenFileDialog
         Dim strFileName As String
 
